@@ -7,10 +7,11 @@ Public Class Mapper
     End Sub
     ''' <summary>
     ''' Each line is "left:right". For Unicode tables the right side is the key, otherwise the left.
-    ''' The first line with a given key wins. The table is never cleared, so a second load merges
-    ''' into it. Only IOException is caught here.
+    ''' The first line with a given key wins. The table is cleared first, so it holds only the map
+    ''' and direction of this load. Only IOException is caught here.
     ''' </summary>
     Public Sub LoadMappingTable(ByVal MappingTableName As String, ByVal IsUnicode As Boolean)
+        MappingTable.Clear()
 
         If IsUnicode = True Then
             Try

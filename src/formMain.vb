@@ -191,18 +191,13 @@ Public Class formMain
       If IsUnicode Then
          'Create a stream reader based on the file stream
          Dim mStreamReader As New StreamReader(mFileStream, Encoding.UTF8)
-         ' ReadLine drops line breaks and the lines are joined with no separator, so the text
-         ' reaches the mapper as one line.
-         While mStreamReader.Peek > -1
-            mResult += mStreamReader.ReadLine
-         End While
+         ' The whole text is read with its line breaks, which no map holds, so they pass through.
+         mResult = mStreamReader.ReadToEnd
       Else
          ' Encoding.Default is the machine's ANSI code page, so how legacy bytes are read depends
          ' on that setting.
          Dim mStreamReader As New StreamReader(mFileStream, Encoding.Default)
-         While mStreamReader.Peek > -1
-            mResult += mStreamReader.ReadLine
-         End While
+         mResult = mStreamReader.ReadToEnd
       End If
 
       mFileStream.Close()
@@ -211,10 +206,9 @@ Public Class formMain
 
    Private Sub ConvertBtn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConvertBtn.Click
       FileOperation()
-      ' Clearing the path fires FilePathTb_TextChanged, which disables ConvertBtn. The next line
-      ' then sets it enabled again.
+      ' Clearing the path fires FilePathTb_TextChanged, which disables ConvertBtn until a path is
+      ' chosen again.
       FilePathTb.Text = ""
-      ConvertBtn.Enabled = True
       MessageBox.Show("The File Has Been Converted Successfully!", "Confirmation", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
    End Sub
 
