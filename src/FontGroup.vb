@@ -14,20 +14,21 @@ Public Class FontGroup
     ''' </summary>
     Public Function LoadFontGroup() As Hashtable
 
-        Dim fs1 = New FileStream("Mapping\FontType.dat", FileMode.Open)
-        Dim reader1 = New StreamReader(fs1)
-        While (reader1.Peek() <> -1)
-            Dim strTemp As String
-            strTemp = reader1.ReadLine()
-            Dim strArray() As String
-            strArray = strTemp.Split(New Char() {"="c})
-            If (strArray.Length = 4) Then
-                If (strArray(0).Contains("#")) Then
-                    Continue While
+        Dim fs1 = New FileStream("Mapping\FontType.dat", FileMode.Open, FileAccess.Read)
+        Using reader1 = New StreamReader(fs1)
+            While (reader1.Peek() <> -1)
+                Dim strTemp As String
+                strTemp = reader1.ReadLine()
+                Dim strArray() As String
+                strArray = strTemp.Split(New Char() {"="c})
+                If (strArray.Length = 4) Then
+                    If (strArray(0).Contains("#")) Then
+                        Continue While
+                    End If
+                    FontGroupTable.Add(strArray(0), strArray(1) + "_" + strArray(3))
                 End If
-                FontGroupTable.Add(strArray(0), strArray(1) + "_" + strArray(3))
-            End If
-        End While
+            End While
+        End Using
 
         Return FontGroupTable
     End Function

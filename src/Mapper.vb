@@ -8,7 +8,7 @@ Public Class Mapper
     ''' <summary>
     ''' Each line is "left:right". For Unicode tables the right side is the key, otherwise the left.
     ''' The first line with a given key wins. The table is cleared first, so it holds only the map
-    ''' and direction of this load. Only IOException is caught here.
+    ''' and direction of this load. A line without ":" is skipped. Only IOException is caught here.
     ''' </summary>
     Public Sub LoadMappingTable(ByVal MappingTableName As String, ByVal IsUnicode As Boolean)
         MappingTable.Clear()
@@ -21,7 +21,7 @@ Public Class Mapper
                 line = reader1.ReadLine
                 While (Not (line Is Nothing))
                     strArray = line.Split(New Char() {":"c})
-                    If MappingTable.ContainsKey(strArray(1)) = False Then
+                    If strArray.Length > 1 AndAlso MappingTable.ContainsKey(strArray(1)) = False Then
                         MappingTable.Add(strArray(1).ToString, strArray(0).ToString)
                     End If
                     line = reader1.ReadLine
@@ -41,7 +41,7 @@ Public Class Mapper
                 line = reader1.ReadLine
                 While (Not (line Is Nothing))
                     strArray = line.Split(New Char() {":"c})
-                    If MappingTable.ContainsKey(strArray(0)) = False Then
+                    If strArray.Length > 1 AndAlso MappingTable.ContainsKey(strArray(0)) = False Then
                         MappingTable.Add(strArray(0), strArray(1))
                     End If
 
@@ -128,6 +128,8 @@ Public Class Mapper
             lao1 = c_Chars(i)
             If i < (c_Chars.Length - 1) Then
                 lao2 = c_Chars(i + 1)
+            Else
+                lao2 = Nothing
             End If
             hex1 = GetHex(lao1)
             hex2 = GetHex(lao2)

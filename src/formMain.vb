@@ -75,9 +75,10 @@ Public Class formMain
       SelectFileBtn.Enabled = True
       ListFontCB.Visible = True
       ' The list is rebuilt from FontGroups on every switch, so entries from the other direction
-      ' do not remain.
+      ' do not remain. The path is cleared too, so Convert waits until Browse has checked the fonts.
       ListFontCB.Items.Clear()
       ListFontCB.Text = ""
+      FilePathTb.Text = ""
       DesiredFontCB.Visible = False
       TargetFontLabel.Visible = False
       Dim mEnumFontGroups As IDictionaryEnumerator = FontGroups.GetEnumerator
@@ -100,6 +101,7 @@ Public Class formMain
       Dim Name, Value As String
       ListFontCB.Items.Clear()
       ListFontCB.Text = ""
+      FilePathTb.Text = ""
       DesiredFontCB.Visible = True
       DesiredFontCB.Items.Clear()
       While mEnumFontGroups.MoveNext
@@ -186,7 +188,7 @@ Public Class formMain
    Public Function ReadFile(ByVal IsUnicode As Boolean, ByVal FilePath As String) As String
       Dim mResult As String = ""
       Dim TotalSize As Integer             'Stored File Leng from bytes to kb
-      Dim mFileStream As New FileStream(FilePath, FileMode.Open)
+      Dim mFileStream As New FileStream(FilePath, FileMode.Open, FileAccess.Read)
       TotalSize = mFileStream.Length / 1024       'FileLeng by bytes from function call  
       If IsUnicode Then
          'Create a stream reader based on the file stream

@@ -1,11 +1,7 @@
 ' Tests need a display (xvfb-run) and MONO_IOMAP=all, as the program does: see README.md.
 Public Class ConverterTests
 
-    ' LoadFontGroup leaves Mapping\FontType.dat open, as the program opens it once a run; the
-    ' stream of an earlier test's form is let go here before the next form reads the file.
     Private Function NewMainForm() As formMain
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
         Dim form As New formMain
         form.Show()
         Return form
@@ -29,6 +25,8 @@ Public Class ConverterTests
             Assert.True(form.AsciiRB.Checked)
             Assert.False(form.ConvertBtn.Enabled)
             Assert.Equal({"Lao Keyboard Glyphs", "Lao Keyboard Glyphs Bold"}, form.ListFontCB.Items.Cast(Of String)())
+            ' The form has closed Mapping\FontType.dat, so it can be read again.
+            Assert.Equal(2, New FontGroup().LoadFontGroup().Count)
         End Using
     End Sub
 
@@ -46,6 +44,9 @@ Public Class ConverterTests
     Public Sub ConvertsLegacyFileToUnicode()
         Using form = NewMainForm()
             Assert.Equal("ສະບາຍດີ", ConvertFile(form, False, "Lao Keyboard Glyphs", "", "lt[kpfu"))
+            ' A direction click empties the font list, so it disables Convert until Browse.
+            form.AsciiRB.PerformClick()
+            Assert.False(form.ConvertBtn.Enabled)
         End Using
     End Sub
 
@@ -82,6 +83,11 @@ Public Class ConverterTests
         ' unmapped character passes through, in both directions.
         Assert.Equal("XBDEYZ", myMapper.Mapping("ABCAZ", True))
         Assert.Equal("YBDEYZ", myMapper.Mapping("ABCAZ", False))
+        ' A map file's blank line or line without ":" is skipped.
+        Dim map = Path.Combine(Path.GetTempPath(), "LaoConverterTest.map")
+        File.WriteAllText(map, "0041:0059" & vbLf & vbLf & "0042" & vbLf & "0043:0044+0045" & vbLf)
+        myMapper.LoadMappingTable(map, False)
+        Assert.Equal("YBDE", myMapper.Mapping("ABC", False))
     End Sub
 
     <Fact>
