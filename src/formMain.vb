@@ -229,10 +229,9 @@ Public Class formMain
    Private Sub quitApp()
       ' Confirmation is asked only when a source font and a file path are both set.
       If (ListFontCB.Text <> "") And (FilePathTb.Text <> "") Then
-         Dim Answer As Integer = 0
+         Dim Answer As DialogResult
          Answer = MessageBox.Show("Are you sure you want to quit Lao Encoding Converter?", "Confirmation!", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-         ' 6 is the value of DialogResult.Yes.
-         If Answer = 6 Then
+         If Answer = System.Windows.Forms.DialogResult.Yes Then
             Me.Close()
          End If
       Else
