@@ -22,7 +22,7 @@ Public Class Mapper
                 While (Not (line Is Nothing))
                     strArray = line.Split(New Char() {":"c})
                     If strArray.Length > 1 AndAlso MappingTable.ContainsKey(strArray(1)) = False Then
-                        MappingTable.Add(strArray(1).ToString, strArray(0).ToString)
+                        MappingTable.Add(strArray(1), strArray(0))
                     End If
                     line = reader1.ReadLine
                 End While
@@ -140,7 +140,7 @@ Public Class Mapper
                 If MappingTable.ContainsKey(hex1 + "+" + hex2) = True Then
                     Target1 = MappingTable.Item(hex1 + "+" + hex2).ToString
                 ElseIf MappingTable.ContainsKey(hex1) = True Then
-                    Target1 = MappingTable.Item(hex1.ToString).ToString
+                    Target1 = MappingTable.Item(hex1).ToString
                 Else
                     ' Unmapped characters pass through unchanged.
                     Target1 = hex1

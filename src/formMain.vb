@@ -82,10 +82,9 @@ Public Class formMain
       DesiredFontCB.Visible = False
       TargetFontLabel.Visible = False
       Dim mEnumFontGroups As IDictionaryEnumerator = FontGroups.GetEnumerator
-      Dim Name, Value As String
+      Dim Name As String
       While mEnumFontGroups.MoveNext
          Name = CType(mEnumFontGroups.Key, String)    'Name of Font Group
-         Value = CType(mEnumFontGroups.Value, String)       'Applicable Map
          ListFontCB.Items.Add(Name)
       End While
    End Sub
@@ -187,9 +186,7 @@ Public Class formMain
 
    Public Function ReadFile(ByVal IsUnicode As Boolean, ByVal FilePath As String) As String
       Dim mResult As String = ""
-      Dim TotalSize As Integer             'Stored File Leng from bytes to kb
       Dim mFileStream As New FileStream(FilePath, FileMode.Open, FileAccess.Read)
-      TotalSize = mFileStream.Length / 1024       'FileLeng by bytes from function call  
       If IsUnicode Then
          'Create a stream reader based on the file stream
          Dim mStreamReader As New StreamReader(mFileStream, Encoding.UTF8)
