@@ -99,9 +99,9 @@ Public Class Mapper
     ''' Pads to four uppercase hex digits, e.g. "A" (41) gives "0041". A Char never needs more than
     ''' four.
     ''' </summary>
-    Public Function GetHex(ByVal Laoch2 As Char) As String
+    Public Function GetHex(ByVal LaoChar As Char) As String
         Dim hex2 As String
-        hex2 = Hex(Convert.ToInt32(Laoch2))
+        hex2 = Hex(Convert.ToInt32(LaoChar))
         If hex2.Length = 3 Then
             Return "0" + hex2
         ElseIf hex2.Length = 2 Then

@@ -3,7 +3,7 @@ Imports System.Text
 
 Public Class formMain
    Dim FontGroups As Hashtable    'It will contain a list of all fonts
-   Dim MyFontGroup As New FontGroup   'Reads the MAP File Name from FontGroup.txt
+   Dim MyFontGroup As New FontGroup   'Reads each font's map number from Mapping\FontType.dat
    Dim SourceFilePath As String     'Path of the file that to be converted
 
 #Region " Conversion Methods "
@@ -137,7 +137,7 @@ Public Class formMain
    End Sub
 
    Public Sub FileOperation()
-      Dim mConvertedText, mSourceText, FullFilePath, FileName, MapName As String
+      Dim mConvertedText, mSourceText, FullFilePath, FileName, MapFolder As String
       Dim MapIndex As Integer
       Dim IndexString, Ext As String
       Dim mFileStream As FileStream
@@ -163,11 +163,11 @@ Public Class formMain
          MapIndex = MyFontGroup.GetFontGroup(DesiredFontCB.SelectedItem.ToString)
       End If
 
-      MapName = "Mapping\"
+      MapFolder = "Mapping\"
       Ext = ".map"
       IndexString = Convert.ToString(MapIndex)
       ' The path is relative to the working directory, e.g. MapIndex 3 gives "Mapping\3.map".
-      FullFilePath = MapName + IndexString + Ext
+      FullFilePath = MapFolder + IndexString + Ext
       ' The table must be loaded in the same direction before Mapping is called.
       myMapper.LoadMappingTable(FullFilePath, IsUnicode)
 
