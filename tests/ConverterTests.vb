@@ -44,7 +44,7 @@ Public Class ConverterTests
     Public Sub ConvertsLegacyFileToUnicode()
         Using form = NewMainForm()
             Assert.Equal("ສະບາຍດີ", ConvertFile(form, False, "Lao Keyboard Glyphs", "", "lt[kpfu"))
-            ' A direction click empties the font list, so it disables Convert until Browse.
+            ' A direction click clears the path, so Convert stays disabled until Browse.
             form.AsciiRB.PerformClick()
             Assert.False(form.ConvertBtn.Enabled)
         End Using
